@@ -1,0 +1,209 @@
+Imports System.Windows.Forms.DataVisualization.Charting
+Imports System.Convert
+
+Partial Public Class DAQ
+    Inherits System.Windows.Forms.Form
+
+    Dim gcy As Integer
+    Dim gcz As Integer
+
+
+    ''' <summary>
+    ''' CalFile changes only when the dialog returns OK. Cancelling keeps the old name and saves
+    ''' nothing.
+    ''' </summary>
+    Private Sub Z13() Handles fcal.Sav
+        Dim SaveFileDialog1 As New SaveFileDialog()
+        Dim Result As DialogResult
+        With SaveFileDialog1
+            .FileName = CalFile
+            .DefaultExt = "CSV"
+            .Filter = "CSV|*.csv"
+            .Title = "Save Calibration File"
+            Result = .ShowDialog()
+            If Result = Windows.Forms.DialogResult.OK Then
+                CalFile = .FileName
+                savcal()
+            End If
+        End With
+    End Sub
+
+    Private Sub ButCom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCom.Click
+        'Set Port Selections
+        comstr = "COM" & LTrim(Str(compt))
+        ' PortName cannot be changed while the port is open, so the port is closed before it is
+        ' reconfigured.
+        COMport.Close()
+        COMport.Dispose()
+        serports = ""
+        For Each sport As String In My.Computer.Ports.SerialPortNames
+            serports = serports & sport & ", "
+        Next
+        COMport.ReadBufferSize = 64
+        compts = InputBox("Currently using: " & comstr & "." & vbCr & "Available Ports: " & serports, "Enter New Com Port #", compt, 5, 5)
+        ' Cancel returns an empty string, and End then stops the whole application.
+        If compts = "" Then End
+
+
+        ' Val reads only leading digits, so text without any gives 0 and the name "COM0".
+        compt = CInt(Val(compts))
+        comstr = "COM" & LTrim(Str(compt))
+        COMport.PortName = comstr
+        compBR = InputBox("Currently using: " & Str(compBR) & ". Enter Baud Rate." & vbCr & "Typically: 19200, 38400", "Enter New Baud Rate", compBR, 5, 5)
+        COMport.BaudRate = compBR
+        Try
+            COMport.Open()
+        Catch ex As Exception
+            serports = ""
+            For Each sport As String In My.Computer.Ports.SerialPortNames
+                serports = serports & sport & ", "
+            Next
+            compt = InputBox(comstr & " Does Not Exist or is being used by another application." & vbCr & "Available Ports: " & serports, "Enter New Com Port #", 1, 5, 5)
+            comstr = "COM" & LTrim(Str(compt))
+            COMport.PortName = comstr
+            COMport.Open()
+        End Try
+        TBBaud.Text = compBR
+        PortBox.Text = compt
+        ' Invoke runs Display on the form's UI thread and waits for it to finish.
+        Me.Invoke(New MethodInvoker(AddressOf Display))
+    End Sub
+
+    Private Sub Z1() Handles f3d.ex3dg
+        But3D.PerformClick()
+    End Sub
+
+    Private Sub Z2() Handles f3d.thi
+        gth = gth + 0.1
+    End Sub
+
+    Private Sub Z3() Handles f3d.thd
+        gth = gth - 0.1
+    End Sub
+
+    Private Sub Z4() Handles f3d.phi
+        ' phi lowers gph and phd raises it.
+        gph = gph - 0.1
+    End Sub
+
+    Private Sub Z5() Handles f3d.phd
+        gph = gph + 0.1
+    End Sub
+
+    Private Sub Z6() Handles f3d.zd
+        gf = gf - 1
+        ' The zoom factor never drops below 1.
+        If (gf < 1) Then gf = 1
+    End Sub
+
+    Private Sub Z7() Handles f3d.zi
+        gf = gf + 1
+    End Sub
+
+    Private Sub Z9() Handles fcal.Ex
+        CalBut.PerformClick()
+    End Sub
+
+    Private Sub Z10() Handles fcal.ab
+        fcal.Hide()
+    End Sub
+
+    Private Sub Z8() Handles f3d.clr
+        ' Both bounds are inclusive, so g must span at least 0..gxs by 0..gys.
+        For i = 0 To gxs 'col
+            For j = 0 To gys 'row
+                g(i, j) = 0
+            Next
+        Next
+
+    End Sub
+
+    Private Sub But3D_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But3D.Click
+        ' gon tracks whether the 3-D window is shown.
+        If (f3d.Visible = True) Then
+            f3d.Hide()
+            gon = False
+        Else
+            f3d.Show()
+            gon = True
+            ' List indexes are zero-based, so the first entry maps to axis column 1. The X list
+            ' feeds gcy and the Y list feeds gcx.
+            gcy = LBx.SelectedIndex + 1
+            gcx = LBy.SelectedIndex + 1
+            gcz = LBz.SelectedIndex + 1
+        End If
+    End Sub
+    Private Sub Z11() Handles f3d.sav
+        file3d = InputBox("Current 3D Save File: " & file3d, "Enter New 3D Graph Data Filename ", file3d)
+        ' FileOpen fails if file number 3 is already open, so it is closed first.
+        FileClose(3)
+
+        FileOpen(3, file3d, OpenMode.Output)
+
+        WriteLine(3, "Contoso Labs DAQ 3-D Data File    Opened: " & Now())
+        WriteLine(3)
+        WriteLine(3, "X Axis:", analabel(gcx))
+        WriteLine(3, "Y Axis:", analabel(gcy))
+        WriteLine(3, "Z Axis:", analabel(gcz))
+        WriteLine(3)
+        For j = gys To 0 Step -1
+            ' Each row starts with its Y value. With gys = 20 and anamax(gcy) = 100, row 10 is
+            ' labelled 50.
+            Write(3, j * anamax(gcy) / gys)
+            For i = 0 To gxs
+                Write(3, g(i, j))
+            Next
+            WriteLine(3)
+        Next
+        ' This empty leading field shifts the X labels one column right, so they sit under the
+        ' data columns rather than the Y-label column.
+        Write(3)
+        For i = 0 To 20
+            Write(3, i * anamax(gcx) / gxs)
+        Next
+        WriteLine(3)
+        FileClose(3)
+
+    End Sub
+
+    Private Sub FSBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FSBut.Click
+        Dim Cmd As String
+        If FSON = True Then
+            FSCOMport.Close()
+            FSON = False
+            FSBut.Text = "Fuel Scale"
+        Else
+            Cmd = ("COM" & LTrim(Str(FScompt)))
+            FScompt = InputBox("Current Port: " & Cmd & vbCr & "Available Ports: " & serports, "Enter New Fuel Scale Com Port #", FScompt, 5, 5)
+            FSBaud = InputBox("Currently using: " & Str(FSBaud) & ". Enter Baud Rate." & vbCr & "Typically: 9600, 19200", "Enter New Baud Rate", FSBaud, 5, 5)
+            Cmd = "COM" & LTrim(Str(FScompt))
+            FSCOMport.PortName = Cmd
+            FSCOMport.BaudRate = FSBaud
+            FSCOMport.ReadBufferSize = 64
+            FSON = True
+            Try
+                FSCOMport.Open()
+            Catch ex As Exception
+                serports = ""
+                For Each sport As String In My.Computer.Ports.SerialPortNames
+                    serports = serports & sport & ", "
+                Next
+                compts = InputBox(Cmd & " Does Not Exist." & vbCr & "Available Ports: " & serports, "Enter New Fuel Scale Com Port #", 1, 5, 5)
+                ' Cancelling here also ends the whole application.
+                If compts = "" Then End
+                FScompt = CInt(Val(compts))
+                FSBaud = InputBox("Currently using: " & Str(FSBaud) & ". Enter Baud Rate." & vbCr & "Typically: 9600, 19200", "Enter New Baud Rate", FSBaud, 5, 5)
+                Cmd = "COM" & LTrim(FScompt)
+                FSCOMport.PortName = Cmd
+                FSCOMport.BaudRate = FSBaud
+                FSCOMport.Open()
+            End Try
+            FSBut.Text = "Scale is ON"
+        End If
+    End Sub
+
+
+    Private Sub DAQ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+End Class
