@@ -52,7 +52,13 @@ Partial Public Class DAQ
         anach = 24
         HS = False
 
+        captions()
+    End Sub
 
+    ''' <summary>
+    ''' Puts the channel labels into the captions Label1 to Label12 and L13 to L24.
+    ''' </summary>
+    Private Sub captions()
         Label1.Text = analabel(1)
         Label2.Text = "" & analabel(2)
         Label3.Text = "" & analabel(3)
@@ -80,6 +86,65 @@ Partial Public Class DAQ
         L24.Text = "" & analabel(24)
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Reads CalFile, the CSV file that savcal writes: a line a setting, its name then its values,
+    ''' then a heading line and a line for each of the 24 channels. Without the file the defaults
+    ''' are taken.
+    ''' </summary>
+    Private Sub loadcals()
+        If Not System.IO.File.Exists(CalFile) Then
+            defaults()
+            Exit Sub
+        End If
+        Dim name As String = ""
+        ' File numbers 2 and 3 are the log and the 3-D file.
+        FileOpen(1, CalFile, OpenMode.Input)
+        Input(1, name) : Input(1, TBTitle.Text)
+        Input(1, name) : Input(1, calrev)
+        Input(1, name) : Input(1, ver)
+        Input(1, name) : Input(1, compt) : Input(1, compBR)
+        Input(1, name) : Input(1, file3d)
+        Input(1, name) : Input(1, ppr1) : Input(1, torqoff1) : Input(1, torqfact1) : Input(1, frictoff1) : Input(1, frictfact1) : Input(1, inert1)
+        Input(1, name) : Input(1, ppr2) : Input(1, torqoff2) : Input(1, torqfact2) : Input(1, frictoff2) : Input(1, frictfact2) : Input(1, inert2)
+        Input(1, name) : Input(1, grafX) : Input(1, grafxtime) : Input(1, deltaT)
+        Input(1, name) : Input(1, saveInt) : Input(1, skip1) : Input(1, skip2)
+        Input(1, name) : Input(1, anach) : Input(1, HS)
+        For ch = 0 To 7
+            Input(1, name)
+        Next
+        For ch = 1 To 24
+            Input(1, name)
+            Input(1, analabel(ch)) : Input(1, anafact(ch)) : Input(1, anaofs(ch)) : Input(1, anamin(ch))
+            Input(1, anamax(ch)) : Input(1, anafilt(ch)) : Input(1, anaon(ch))
+        Next
+        FileClose(1)
+        timeav = deltaT
+
+        captions()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the settings and the 24 channels to CalFile in the layout that loadcals reads.
+    ''' </summary>
+    Private Sub savcal()
+        FileOpen(1, CalFile, OpenMode.Output)
+        WriteLine(1, "Title", TBTitle.Text)
+        WriteLine(1, "Cal Revision", calrev)
+        WriteLine(1, "Version", ver)
+        WriteLine(1, "Com Port, Baud", compt, compBR)
+        WriteLine(1, "3D File", file3d)
+        WriteLine(1, "Engine Dyno", ppr1, torqoff1, torqfact1, frictoff1, frictfact1, inert1)
+        WriteLine(1, "Chassis Dyno", ppr2, torqoff2, torqfact2, frictoff2, frictfact2, inert2)
+        WriteLine(1, "Graph X, Period (s), Data Rate (s)", grafX, grafxtime, deltaT)
+        WriteLine(1, "Save Interval, Display Intervals", saveInt, skip1, skip2)
+        WriteLine(1, "Channels, High Speed", anach, HS)
+        WriteLine(1, "Channel", "Label", "Factor", "Offset", "Min", "Max", "Filter", "On")
+        For ch = 1 To 24
+            WriteLine(1, ch, analabel(ch), anafact(ch), anaofs(ch), anamin(ch), anamax(ch), anafilt(ch), anaon(ch))
+        Next
+        FileClose(1)
     End Sub
 
 #Region "COM 1"

@@ -4,8 +4,6 @@ Imports System.Convert
 Partial Public Class DAQ
     Inherits System.Windows.Forms.Form
 
-    Dim gcy As Integer
-    Dim gcz As Integer
 
 
     ''' <summary>
