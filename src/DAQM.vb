@@ -80,12 +80,11 @@ Partial Public Class DAQ
     End Sub
 
     Private Sub Z4() Handles f3d.phi
-        ' phi lowers gph and phd raises it.
-        gph = gph - 0.1
+        gph = gph + 0.1
     End Sub
 
     Private Sub Z5() Handles f3d.phd
-        gph = gph + 0.1
+        gph = gph - 0.1
     End Sub
 
     Private Sub Z6() Handles f3d.zd
@@ -124,10 +123,9 @@ Partial Public Class DAQ
         Else
             f3d.Show()
             gon = True
-            ' List indexes are zero-based, so the first entry maps to axis column 1. The X list
-            ' feeds gcy and the Y list feeds gcx.
-            gcy = LBx.SelectedIndex + 1
-            gcx = LBy.SelectedIndex + 1
+            ' List indexes are zero-based, so the first entry maps to axis column 1.
+            gcx = LBx.SelectedIndex + 1
+            gcy = LBy.SelectedIndex + 1
             gcz = LBz.SelectedIndex + 1
         End If
     End Sub
