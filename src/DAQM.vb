@@ -199,6 +199,43 @@ Partial Public Class DAQ
     End Sub
 
 
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        saveInt = AskSamples("Save Interval", "to log in one record", saveInt)
+        IntBox.Text = saveInt
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        skip1 = AskSamples("Display Interval", "between plotted points", skip1)
+        Timebox1.Text = Str(skip1)
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        skip2 = AskSamples("Display Interval", "between plotted points", skip2)
+        Timebox2.Text = Str(skip2)
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a number of samples. Cancel or an empty answer keeps the current one.
+    ''' </summary>
+    Private Function AskSamples(ByVal what As String, ByVal use As String, ByVal current As Integer) As Integer
+        tempstr = InputBox("Currently using: " & Str(current) & "." & vbCr & "Enter the number of samples " & use & ".", "Enter New " & what, current, 5, 5)
+        If tempstr = "" Then Return current
+        Return Val(tempstr)
+    End Function
+
+    ''' <summary>
+    ''' Saves the settings to CalFile, closes the log and the ports, and closes the main window,
+    ''' which ends the program.
+    ''' </summary>
+    Private Sub butExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butExit.Click
+        savcal()
+        quit = True 'the receive code stops reading
+        FileClose(2)
+        COMport.Close()
+        FSCOMport.Close()
+        Close()
+    End Sub
+
     Private Sub DAQ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
