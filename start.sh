@@ -1,0 +1,15 @@
+#!/usr/bin/env bash
+# Starts DAQ Monitor here: builds it, then runs it under Mono in the working folder (where its
+# port ./COM<n> is made), through the receive-event launcher of stubs/, with the pty library
+# preloaded, and under Xvfb when there is no display.
+# Usage: start.sh CALFILE
+set -eu
+here=$(cd "$(dirname "$0")" && pwd)
+dotnet build -nologo -v q "$here/stubs/SerialEvents/SerialEvents.vbproj" >&2
+bin=$here/stubs/SerialEvents/bin/Debug/net48
+export LD_PRELOAD=$bin/ptyioctl.so MONO_IOMAP=all
+if [ -n "${DISPLAY:-}" ]; then
+  exec mono "$bin/SerialEvents.exe" "$@"
+else
+  exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$bin/SerialEvents.exe" "$@"
+fi
