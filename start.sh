@@ -11,5 +11,5 @@ export LD_PRELOAD=$bin/ptyioctl.so MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then
   exec mono "$bin/SerialEvents.exe" "$@"
 else
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$bin/SerialEvents.exe" "$@"
+  exec xvfb-run -a -s "-screen 0 1600x1200x24" mono "$bin/SerialEvents.exe" "$@"
 fi

@@ -80,8 +80,9 @@ Public Class Bench
     End Function
 
     ''' <summary>Sends one line from the DAQ unit on port 4 and waits until the window shows it.</summary>
-    Public Sub Sample(line As String)
-        Send(4, line & vbCrLf)
+    Public Sub Sample(line As String, Optional port As Integer = 4)
+        Settle(0.12) ' the channel boxes take a value at most every 0.1 s
+        Send(port, line & vbCrLf)
         WaitFor(Function() Daq.SerCom.Text.Trim() = line)
     End Sub
 
@@ -117,10 +118,25 @@ Public Class Bench
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
     End Function
 
+    ''' <summary>The log's data rows after its first header, each split into its fields.</summary>
+    Public Shared Function Rows(log As String()) As String()()
+        Return log.Skip(3).Select(Function(row) row.Split(","c).Select(Function(f) f.Trim(""""c).Trim()).ToArray()).ToArray()
+    End Function
+
+    ''' <summary>The open window of this type (DAQ keeps its dialogs to itself).</summary>
+    Public Shared Function Window(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Single()
+    End Function
+
+    ''' <summary>A value the program keeps to itself, such as the 3-D view's angles.</summary>
+    Public Function Field(name As String) As Object
+        Return GetType(DAQ).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Daq)
+    End Function
+
     Public Shared Sub WaitFor(done As Func(Of Boolean), Optional seconds As Double = 10)
         Dim until = Date.Now.AddSeconds(seconds)
         Do Until done()
-            If Date.Now > until Then Throw New TimeoutException("waited in vain")
+            If Date.Now > until Then Throw New TimeoutException("waited in vain " & If(Application.OpenForms.OfType(Of DAQ)().FirstOrDefault()?.SerCom.Text, "").Replace(vbCr, "<CR>").Replace(vbLf, "<LF>"))
             Application.DoEvents()
             Thread.Sleep(10)
         Loop
