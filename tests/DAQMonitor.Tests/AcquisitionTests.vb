@@ -82,6 +82,7 @@ Public Class AcquisitionTests
             Dim run = Path.Combine(b.Folder, "RUN2.CSV")
             File.WriteAllText(run, "earlier run")
             b.Answer("Save Data File", run)
+            b.Answer("Save", "") ' Mono's dialog asks whether to overwrite the file
             daq.ButLog.PerformClick()
             Assert.Equal(run, daq.LogBox.Text)
             Assert.Equal("earlier run", File.ReadAllText(Path.Combine(b.Folder, "RUN2BAK.CSV")))

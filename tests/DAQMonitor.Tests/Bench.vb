@@ -99,17 +99,14 @@ Public Class Bench
 
     Private Sub clerk_Tick(sender As Object, e As EventArgs) Handles clerk.Tick
         If answers.Count = 0 Then Exit Sub
-        For Each dialog In Application.OpenForms.Cast(Of Form)().ToList()
+        For Each dialog In Application.OpenForms.Cast(Of Form)().Reverse()
             If dialog.Text <> answers.Peek()(0) Then Continue For
             Dim reply = answers.Dequeue()(1)
-            If reply Is Nothing Then
-                dialog.CancelButton.PerformClick()
-            Else
-                For Each box In Descendants(dialog).Where(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox)
-                    box.Text = reply
-                Next
-                dialog.AcceptButton.PerformClick()
-            End If
+            For Each box In Descendants(dialog).Where(Function(c) reply IsNot Nothing AndAlso (TypeOf c Is TextBox OrElse TypeOf c Is ComboBox))
+                box.Text = reply
+            Next
+            ' Pressed once this tick is over, so that the clerk also answers a dialog the press opens.
+            dialog.BeginInvoke(New MethodInvoker(AddressOf If(reply Is Nothing, dialog.CancelButton, dialog.AcceptButton).PerformClick))
             Exit For
         Next
     End Sub
@@ -125,7 +122,7 @@ Public Class Bench
 
     ''' <summary>The open window of this type (DAQ keeps its dialogs to itself).</summary>
     Public Shared Function Window(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().Single()
+        Return Application.OpenForms.OfType(Of T)().Single(Function(f) f.Visible)
     End Function
 
     ''' <summary>A value the program keeps to itself, such as the 3-D view's angles.</summary>
@@ -136,7 +133,7 @@ Public Class Bench
     Public Shared Sub WaitFor(done As Func(Of Boolean), Optional seconds As Double = 10)
         Dim until = Date.Now.AddSeconds(seconds)
         Do Until done()
-            If Date.Now > until Then Throw New TimeoutException("waited in vain " & If(Application.OpenForms.OfType(Of DAQ)().FirstOrDefault()?.SerCom.Text, "").Replace(vbCr, "<CR>").Replace(vbLf, "<LF>"))
+            If Date.Now > until Then Throw New TimeoutException("waited in vain")
             Application.DoEvents()
             Thread.Sleep(10)
         Loop
@@ -161,6 +158,9 @@ Public Class Bench
     Public Sub Dispose() Implements IDisposable.Dispose
         clerk.Stop()
         If Daq IsNot Nothing AndAlso Not Daq.IsDisposed Then Daq.butExit.PerformClick()
+        For Each form In Application.OpenForms.Cast(Of Form)().ToList()
+            form.Dispose()
+        Next
         For Each line In lines.Values
             line.Dispose()
         Next
