@@ -200,7 +200,7 @@ Partial Public Class DAQ
 
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        saveInt = AskSamples("Save Interval", "to log in one record", saveInt)
+        saveInt = AskSamples("Save Interval", "per log record", saveInt)
         IntBox.Text = saveInt
     End Sub
 
@@ -218,7 +218,7 @@ Partial Public Class DAQ
     ''' Asks for a number of samples. Cancel or an empty answer keeps the current one.
     ''' </summary>
     Private Function AskSamples(ByVal what As String, ByVal use As String, ByVal current As Integer) As Integer
-        tempstr = InputBox("Currently using: " & Str(current) & "." & vbCr & "Enter the number of samples " & use & ".", "Enter New " & what, current, 5, 5)
+        tempstr = InputBox("Currently using: " & Str(current) & "." & vbCr & "Enter samples " & use & ".", "Enter New " & what, current, 5, 5)
         If tempstr = "" Then Return current
         Return Val(tempstr)
     End Function
