@@ -1,7 +1,8 @@
 ' Stand-in for the serial port's receive event: Mono's SerialPort never raises DataReceived. A
 ' background thread raises it, through the port's own internal OnDataReceived, for each open
-' SerialPort that an open form holds, whenever its unread byte count has changed since the
-' handler last returned. Main starts that thread, then runs DAQMonitor.exe's own entry point.
+' SerialPort that an open form holds, each round in which it has unread bytes, as a device that
+' keeps sending would have it raised. Main starts that thread, then runs DAQMonitor.exe's own
+' entry point.
 Imports System.Collections.Generic
 Imports System.IO.Ports
 Imports System.Reflection
@@ -27,7 +28,6 @@ Public Class SerialEvents
                                                                 New Type() {GetType(SerialDataReceivedEventArgs)}, Nothing)
         Dim chars As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), Flags, Nothing,
                                                        New Object() {SerialData.Chars}, Nothing)
-        Dim seen As New Dictionary(Of SerialPort, Integer)
         Do
             Dim ports As New List(Of SerialPort)
             Try
@@ -41,15 +41,9 @@ Public Class SerialEvents
             End Try
             For Each port In ports
                 Try
-                    If port Is Nothing OrElse Not port.IsOpen Then Continue For
-                    Dim last As Integer
-                    seen.TryGetValue(port, last)
-                    Dim count As Integer = port.BytesToRead
-                    If count > 0 AndAlso count <> last Then
+                    If port IsNot Nothing AndAlso port.IsOpen AndAlso port.BytesToRead > 0 Then
                         raise.Invoke(port, New Object() {chars})
-                        count = If(port.IsOpen, port.BytesToRead, 0)
                     End If
-                    seen(port) = count
                 Catch ex As Exception
                     ' The port closed under the handler: nothing to raise.
                 End Try
