@@ -1,8 +1,10 @@
 ' Stand-in for the serial port's receive event: Mono's SerialPort never raises DataReceived. A
 ' background thread raises it, through the port's own internal OnDataReceived, for each open
-' SerialPort that an open form holds, each round in which it has unread bytes, as a device that
-' keeps sending would have it raised. Main starts that thread, then runs DAQMonitor.exe's own
-' entry point.
+' SerialPort that an open form holds, whenever its unread byte count has changed since the
+' handler last returned, and each round while it holds more than 128 unread bytes: a pty that has
+' filled holds its writer back until its reader has taken it down to 128, where a device that keeps
+' sending would have more arriving. Main starts that thread, then runs DAQMonitor.exe's own entry
+' point.
 Imports System.Collections.Generic
 Imports System.IO.Ports
 Imports System.Reflection
@@ -22,12 +24,16 @@ Public Class SerialEvents
         pump.Start()
     End Sub
 
+    ''' <summary>The unread bytes that a filled pty must come down to before it lets its writer on.</summary>
+    Private Const Held As Integer = 128
+
     Private Shared Sub Run()
         Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
         Dim raise As MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", Flags, Nothing,
                                                                 New Type() {GetType(SerialDataReceivedEventArgs)}, Nothing)
         Dim chars As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), Flags, Nothing,
                                                        New Object() {SerialData.Chars}, Nothing)
+        Dim seen As New Dictionary(Of SerialPort, Integer)
         Do
             Dim ports As New List(Of SerialPort)
             Try
@@ -41,9 +47,15 @@ Public Class SerialEvents
             End Try
             For Each port In ports
                 Try
-                    If port IsNot Nothing AndAlso port.IsOpen AndAlso port.BytesToRead > 0 Then
+                    If port Is Nothing OrElse Not port.IsOpen Then Continue For
+                    Dim last As Integer
+                    seen.TryGetValue(port, last)
+                    Dim count As Integer = port.BytesToRead
+                    If count > 0 AndAlso (count <> last OrElse count > Held) Then
                         raise.Invoke(port, New Object() {chars})
+                        count = If(port.IsOpen, port.BytesToRead, 0)
                     End If
+                    seen(port) = count
                 Catch ex As Exception
                     ' The port closed under the handler: nothing to raise.
                 End Try
