@@ -150,7 +150,8 @@ Partial Public Class DAQ
 #Region "COM 1"
     ''' <summary>
     ''' DataReceived runs off the UI thread, so all control and chart work goes to Display through
-    ''' BeginInvoke. Display reads RXtxt when it runs, not when it was queued.
+    ''' BeginInvoke. Each line goes with its own call, so a later line cannot overwrite it before
+    ''' Display runs.
     ''' </summary>
     Private Sub Reciever(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles COMport.DataReceived
         ' Two paths: one reads everything available and splits it into lines (HS = True),
@@ -172,10 +173,10 @@ Partial Public Class DAQ
                         While InStr(Rxtmp, vbCr, CompareMethod.Binary) > 1
                             oldstring = Rxtmp
                             ' Keeps the line plus the character after the CR. For "1,2" CR LF "3",
-                            ' InStr is 4, so RXtxt gets five characters and Rxtmp keeps LF "3".
-                            RXtxt = Mid(Rxtmp, 1, InStr(Rxtmp, vbCr, CompareMethod.Binary) + 1)
+                            ' InStr is 4, so the line gets five characters and Rxtmp keeps LF "3".
+                            Dim line As String = Mid(Rxtmp, 1, InStr(Rxtmp, vbCr, CompareMethod.Binary) + 1)
                             Rxtmp = Mid(Rxtmp, InStr(Rxtmp, vbCr, CompareMethod.Binary) + 1, Len(Rxtmp))
-                            BeginInvoke(New MethodInvoker(AddressOf Display))
+                            BeginInvoke(New Action(Of String)(AddressOf Display), line)
                         End While
                         ' A leftover of one character or less is dropped rather than carried into
                         ' the next read.
@@ -189,8 +190,7 @@ Partial Public Class DAQ
 
                         ' ReadTo waits for a CR and returns the text without it. A timeout throws
                         ' and is reported by the Catch below.
-                        RXtxt = COMport.ReadTo(vbCr)
-                        BeginInvoke(New MethodInvoker(AddressOf Display))
+                        BeginInvoke(New Action(Of String)(AddressOf Display), COMport.ReadTo(vbCr))
                     End If
                 End If
             Catch ex As Exception
@@ -222,6 +222,14 @@ Partial Public Class DAQ
 #End Region
 
 #Region "DISPLAY"
+    ''' <summary>
+    ''' Shows one line that the receive thread handed on.
+    ''' </summary>
+    Private Sub Display(ByVal line As String)
+        RXtxt = line
+        Display()
+    End Sub
+
     Private Sub Display()
         quit = False
         tsw = CType(sw.elapsed, TimeSpan) - tstart
@@ -475,9 +483,8 @@ Partial Public Class DAQ
                 ' Setting tc1 to skip1 makes the next sample add a point right away.
                 tc1 = skip1
                 Chart2.Series(0).Points.Clear()
-                ' ReadTo throws away port input up to the next "Z" and blocks this UI thread until
-                ' one arrives or the read times out.
-                tempstr = COMport.ReadTo("Z")
+                ' Clearing Chart2 also throws away unread port input, without waiting for more.
+                COMport.DiscardInBuffer()
             End If
             Timebox1.Text = Str(skip1)
 

@@ -36,13 +36,15 @@ Public Class AcquisitionTests
     Public Sub HighSpeedJoinsALineSplitAcrossTwoReads()
         Using b As New Bench
             Dim daq = Started(b, highSpeed:=True)
-            b.Send(4, "1,2,3,4" & vbCrLf & "5,")
-            Bench.WaitFor(Function() daq.SerCom.Text.Trim() = "1,2,3,4")
+            b.Send(4, "1,2,3,4" & vbCrLf & "2,2,3,4" & vbCrLf & "3,2,3,4" & vbCrLf & "5,")
+            Bench.WaitFor(Function() daq.SerCom.Text.Trim() = "3,2,3,4")
             Bench.Settle(0.12)
             b.Send(4, "6,7,8" & vbCrLf)
             Bench.WaitFor(Function() daq.SerCom.Text.Trim() = "5,6,7,8")
             Assert.Equal("11.0", daq.TextBox1.Text)
-            Assert.Equal({"11", "2", "5", ""}, Bench.Rows(b.Finish()).Last().Skip(1))
+            Dim rows = Bench.Rows(b.Finish())
+            Assert.Equal({"3", "5", "7", "11"}, rows.Select(Function(r) r(1)))
+            Assert.Equal({"11", "2", "5.75", ""}, rows.Last().Skip(1))
         End Using
     End Sub
 

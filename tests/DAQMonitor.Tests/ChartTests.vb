@@ -93,11 +93,14 @@ Public Class ChartTests
             Assert.Empty(daq.Chart3.Series(0).Points)
             Assert.Equal(3, daq.Chart2.Series(0).Points.Count)
             daq.ClearBox2.Checked = True
-            ThreadPool.QueueUserWorkItem(Sub()
-                                             Thread.Sleep(500)
-                                             b.Send(4, "Z")
-                                         End Sub)
-            b.Sample("2300,40,7,5")
+            Using cleared As New ManualResetEvent(False)
+                ' Frees a window that waits for a "Z" the unit never sends, so that the test fails, not hangs.
+                ThreadPool.QueueUserWorkItem(Sub() If Not cleared.WaitOne(3000) Then b.Send(4, "Z"))
+                Dim clock = Stopwatch.StartNew()
+                b.Sample("2300,40,7,5")
+                cleared.Set()
+                Assert.InRange(clock.Elapsed.TotalSeconds, 0, 2)
+            End Using
             Assert.Empty(daq.Chart2.Series(0).Points)
         End Using
     End Sub
