@@ -14,21 +14,24 @@ Partial Public Class DAQ
             .Filter = "CSV|*.csv"
             .Title = "Save Data File"
             result = .ShowDialog()
-            ' On Cancel SaveFile keeps its previous value, and the backup and open below still use
-            ' it.
+            ' On Cancel the log goes on as it is.
             If result = DialogResult.OK Then
                 SaveFile = .FileName
+            Else
+                Exit Sub
             End If
         End With
 
+        ' The log is closed first, as an open file cannot be renamed to its backup.
+        FileClose(2)
         If System.IO.File.Exists(SaveFile) Then
             file = New System.IO.FileInfo(SaveFile)
             ' Backup existing file
             fname = file.DirectoryName()
             tempstr = file.Name
-            If InStr(SaveFile, ".") Then
-                ' Cuts at the first dot, so "run.1.csv" backs up as "runBAK.CSV".
-                tempstr = Mid(tempstr, 1, InStr(tempstr, ".") - 1) & "BAK.CSV"
+            If InStr(tempstr, ".") Then
+                ' Cuts at the last dot, so "run.1.csv" backs up as "run.1BAK.CSV".
+                tempstr = Mid(tempstr, 1, InStrRev(tempstr, ".") - 1) & "BAK.CSV"
             Else
                 tempstr = tempstr & "BAK.CSV"
             End If
@@ -40,7 +43,6 @@ Partial Public Class DAQ
             My.Computer.FileSystem.RenameFile(SaveFile, tempstr)
         End If
 
-        FileClose(2)
         FileOpen(2, SaveFile, OpenMode.Output)
         WriteLine(2, "Northwind Instruments DAQ Log Version: " & ver & "    Opened: " & Now())
         Write(2, "Time (s)")

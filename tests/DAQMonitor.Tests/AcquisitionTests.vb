@@ -81,6 +81,10 @@ Public Class AcquisitionTests
     Public Sub LogFileNameStartsANewLogAndKeepsTheOldFileAsBak()
         Using b As New Bench
             Dim daq = Started(b)
+            b.Sample("3,0,0,0")
+            b.Answer("Save Data File", Nothing)
+            daq.ButLog.PerformClick()
+            Assert.False(File.Exists(Path.Combine(b.Folder, "RIGLOGBAK.CSV")))
             Dim run = Path.Combine(b.Folder, "RUN2.CSV")
             File.WriteAllText(run, "earlier run")
             b.Answer("Save Data File", run)
@@ -92,6 +96,7 @@ Public Class AcquisitionTests
             Dim log = b.Finish()
             Assert.Equal("""Time (s)"",""RPM Eng"",""Temp"",""Volts"",""Weight (g)""", log(1))
             Assert.Equal("9", Bench.Rows(log).Single()(1))
+            Assert.Equal("7", Bench.Rows(File.ReadAllLines(Path.Combine(b.Folder, "RIGLOG.CSV"))).Single()(1))
         End Using
     End Sub
 
