@@ -126,26 +126,34 @@ Partial Public Class DAQ
             compts = InputBox(comstr & " Does Not Exist." & vbCr & "Available Ports: " & serports, "Enter New Com Port #", 1, 5, 5)
             If compts = "" Then End
             compt = Val(compts)
-            compBR = InputBox("Currently using: " & Str(compBR) & ". Enter Baud Rate." & vbCr & "Typically: 19200, 38400, 115200 (High Speed)", "Enter New Baud Rate", compBR, 5, 5)
+            ' Cancel, an empty or a non-numeric answer keeps the baud rate.
+            tempstr = InputBox("Currently using: " & Str(compBR) & ". Enter Baud Rate." & vbCr & "Typically: 19200, 38400, 115200 (High Speed)", "Enter New Baud Rate", compBR, 5, 5)
+            If Val(tempstr) > 0 Then compBR = Val(tempstr)
             ' This is built from the typed text rather than compt, so typing "5" yields "COM5".
             comstr = "COM" & LTrim(compts)
             COMport.PortName = comstr
             COMport.BaudRate = compBR
-            ' This second Open is outside the Try, so if it fails the exception leaves New.
-            COMport.Open()
+            ' If this second Open fails too, the program ends, as on Cancel.
+            Try
+                COMport.Open()
+            Catch ex2 As System.Exception
+                MsgBox(comstr & " could not be opened:" & vbCr & ex2.Message)
+                End
+            End Try
         End Try
 
         ' 5/22/2009
         'Determine log file name
         SaveFile = UCase(CalFile)
-        ' The first "CAL" anywhere in the upper-cased path is replaced, including one in a folder
-        ' name. For example, C:\Contoso\DAQCal.CSV becomes C:\Contoso\DAQLOG.CSV.
-        If InStr(SaveFile, "CAL") <> 0 Then
-            SaveFile = Mid(CalFile, 1, InStr(SaveFile, "CAL") - 1) & "LOG" & Mid(CalFile, InStr(SaveFile, "CAL") + 3, Len(CalFile))
-        ElseIf InStr(SaveFile, ".") <> 0 Then
-            ' The path is cut at its first dot, even one in a folder name. For example,
-            ' C:\data\run1.txt becomes C:\data\run1LOG.CSV.
-            SaveFile = Mid(CalFile, 1, InStr(CalFile, ".") - 1) & "LOG.CSV"
+        ' The first "CAL" in the upper-cased file name is replaced; the folders are left as they
+        ' are. For example, C:\Contoso\DAQCal.CSV becomes C:\Contoso\DAQLOG.CSV.
+        Dim namepos As Integer = Len(CalFile) - Len(System.IO.Path.GetFileName(CalFile)) + 1
+        If InStr(namepos, SaveFile, "CAL") <> 0 Then
+            SaveFile = Mid(CalFile, 1, InStr(namepos, SaveFile, "CAL") - 1) & "LOG" & Mid(CalFile, InStr(namepos, SaveFile, "CAL") + 3, Len(CalFile))
+        ElseIf InStr(namepos, SaveFile, ".") <> 0 Then
+            ' The file name is cut at its first dot. For example, C:\data\run1.txt becomes
+            ' C:\data\run1LOG.CSV.
+            SaveFile = Mid(CalFile, 1, InStr(namepos, CalFile, ".") - 1) & "LOG.CSV"
         Else
             SaveFile = CalFile & "LOG.CSV"
         End If
@@ -163,8 +171,8 @@ Partial Public Class DAQ
             tempstr = StrFile
             ' Only one backup is kept. Any earlier BAK file is deleted first, because RenameFile
             ' fails when the target already exists.
-            If InStr(SaveFile, ".") <> 0 Then
-                tempstr = Mid(tempstr, 1, InStr(tempstr, ".") - 1) & "BAK.CSV"
+            If InStr(tempstr, ".") <> 0 Then
+                tempstr = Mid(tempstr, 1, InStrRev(tempstr, ".") - 1) & "BAK.CSV"
             Else
                 tempstr = tempstr & "BAK.CSV"
             End If

@@ -442,6 +442,7 @@ Partial Public Class DAQ
             fcal.TextBox64.Text = anamin(1)
             fcal.TextBox80.Text = anamax(1)
             fcal.TextBox96.Text = anafilt(1)
+            fcal.CheckBox1.Checked = False
             If anaon(1) Then
                 fcal.CheckBox1.Checked = True
             End If
@@ -452,6 +453,7 @@ Partial Public Class DAQ
             fcal.TextBox63.Text = anamin(2)
             fcal.TextBox79.Text = anamax(2)
             fcal.TextBox95.Text = anafilt(2)
+            fcal.CheckBox2.Checked = False
             If anaon(2) Then
                 fcal.CheckBox2.Checked = True
             End If
@@ -462,6 +464,7 @@ Partial Public Class DAQ
             fcal.TextBox62.Text = anamin(3)
             fcal.TextBox78.Text = anamax(3)
             fcal.TextBox94.Text = anafilt(3)
+            fcal.CheckBox3.Checked = False
             If anaon(3) Then
                 fcal.CheckBox3.Checked = True
             End If
@@ -472,6 +475,7 @@ Partial Public Class DAQ
             fcal.TextBox61.Text = anamin(4)
             fcal.TextBox77.Text = anamax(4)
             fcal.TextBox93.Text = anafilt(4)
+            fcal.CheckBox4.Checked = False
             If anaon(4) Then
                 fcal.CheckBox4.Checked = True
             End If
@@ -482,6 +486,7 @@ Partial Public Class DAQ
             fcal.TextBox60.Text = anamin(5)
             fcal.TextBox76.Text = anamax(5)
             fcal.TextBox92.Text = anafilt(5)
+            fcal.CheckBox5.Checked = False
             If anaon(5) Then
                 fcal.CheckBox5.Checked = True
             End If
@@ -492,6 +497,7 @@ Partial Public Class DAQ
             fcal.TextBox59.Text = anamin(6)
             fcal.TextBox75.Text = anamax(6)
             fcal.TextBox91.Text = anafilt(6)
+            fcal.CheckBox6.Checked = False
             If anaon(6) Then
                 fcal.CheckBox6.Checked = True
             End If
@@ -502,6 +508,7 @@ Partial Public Class DAQ
             fcal.TextBox58.Text = anamin(7)
             fcal.TextBox74.Text = anamax(7)
             fcal.TextBox90.Text = anafilt(7)
+            fcal.CheckBox7.Checked = False
             If anaon(7) Then
                 fcal.CheckBox7.Checked = True
             End If
@@ -512,6 +519,7 @@ Partial Public Class DAQ
             fcal.TextBox57.Text = anamin(8)
             fcal.TextBox73.Text = anamax(8)
             fcal.TextBox89.Text = anafilt(8)
+            fcal.CheckBox8.Checked = False
             If anaon(8) Then
                 fcal.CheckBox8.Checked = True
             End If
@@ -522,6 +530,7 @@ Partial Public Class DAQ
             fcal.TextBox56.Text = anamin(9)
             fcal.TextBox72.Text = anamax(9)
             fcal.TextBox88.Text = anafilt(9)
+            fcal.CheckBox9.Checked = False
             If anaon(9) Then
                 fcal.CheckBox9.Checked = True
             End If
@@ -532,6 +541,7 @@ Partial Public Class DAQ
             fcal.TextBox55.Text = anamin(10)
             fcal.TextBox71.Text = anamax(10)
             fcal.TextBox87.Text = anafilt(10)
+            fcal.CheckBox10.Checked = False
             If anaon(10) Then
                 fcal.CheckBox10.Checked = True
             End If
@@ -542,6 +552,7 @@ Partial Public Class DAQ
             fcal.TextBox54.Text = anamin(11)
             fcal.TextBox70.Text = anamax(11)
             fcal.TextBox86.Text = anafilt(11)
+            fcal.CheckBox11.Checked = False
             If anaon(11) Then
                 fcal.CheckBox11.Checked = True
             End If
@@ -552,6 +563,7 @@ Partial Public Class DAQ
             fcal.TextBox53.Text = anamin(12)
             fcal.TextBox69.Text = anamax(12)
             fcal.TextBox85.Text = anafilt(12)
+            fcal.CheckBox12.Checked = False
             If anaon(12) Then
                 fcal.CheckBox12.Checked = True
             End If
@@ -562,6 +574,7 @@ Partial Public Class DAQ
             fcal.TextBox52.Text = anamin(13)
             fcal.TextBox68.Text = anamax(13)
             fcal.TextBox84.Text = anafilt(13)
+            fcal.CheckBox13.Checked = False
             If anaon(13) Then
                 fcal.CheckBox13.Checked = True
             End If
@@ -572,6 +585,7 @@ Partial Public Class DAQ
             fcal.TextBox51.Text = anamin(14)
             fcal.TextBox67.Text = anamax(14)
             fcal.TextBox83.Text = anafilt(14)
+            fcal.CheckBox14.Checked = False
             If anaon(14) Then
                 fcal.CheckBox14.Checked = True
             End If
@@ -582,6 +596,7 @@ Partial Public Class DAQ
             fcal.TextBox50.Text = anamin(15)
             fcal.TextBox66.Text = anamax(15)
             fcal.TextBox82.Text = anafilt(15)
+            fcal.CheckBox15.Checked = False
             If anaon(15) Then
                 fcal.CheckBox15.Checked = True
             End If
@@ -592,6 +607,7 @@ Partial Public Class DAQ
             fcal.TextBox49.Text = anamin(16)
             fcal.TextBox65.Text = anamax(16)
             fcal.TextBox81.Text = anafilt(16)
+            fcal.CheckBox16.Checked = False
             If anaon(16) Then
                 fcal.CheckBox16.Checked = True
             End If
@@ -602,6 +618,7 @@ Partial Public Class DAQ
             fcal.I17.Text = anamin(17)
             fcal.O17.Text = anamax(17)
             fcal.P17.Text = anafilt(17)
+            fcal.CheckBox17.Checked = False
             If anaon(17) Then
                 fcal.CheckBox17.Checked = True
             End If
@@ -612,6 +629,7 @@ Partial Public Class DAQ
             fcal.I18.Text = anamin(18)
             fcal.O18.Text = anamax(18)
             fcal.P18.Text = anafilt(18)
+            fcal.CheckBox18.Checked = False
             If anaon(18) Then
                 fcal.CheckBox18.Checked = True
             End If
@@ -622,6 +640,7 @@ Partial Public Class DAQ
             fcal.I19.Text = anamin(19)
             fcal.O19.Text = anamax(19)
             fcal.P19.Text = anafilt(19)
+            fcal.CheckBox19.Checked = False
             If anaon(19) Then
                 fcal.CheckBox19.Checked = True
             End If
@@ -632,6 +651,7 @@ Partial Public Class DAQ
             fcal.I20.Text = anamin(20)
             fcal.O20.Text = anamax(20)
             fcal.P20.Text = anafilt(20)
+            fcal.CheckBox20.Checked = False
             If anaon(20) Then
                 fcal.CheckBox20.Checked = True
             End If
@@ -642,6 +662,7 @@ Partial Public Class DAQ
             fcal.I21.Text = anamin(21)
             fcal.O21.Text = anamax(21)
             fcal.P21.Text = anafilt(21)
+            fcal.CheckBox21.Checked = False
             If anaon(21) Then
                 fcal.CheckBox21.Checked = True
             End If
@@ -652,6 +673,7 @@ Partial Public Class DAQ
             fcal.I22.Text = anamin(22)
             fcal.O22.Text = anamax(22)
             fcal.P22.Text = anafilt(22)
+            fcal.CheckBox22.Checked = False
             If anaon(22) Then
                 fcal.CheckBox22.Checked = True
             End If
@@ -662,6 +684,7 @@ Partial Public Class DAQ
             fcal.I23.Text = anamin(23)
             fcal.O23.Text = anamax(23)
             fcal.P23.Text = anafilt(23)
+            fcal.CheckBox23.Checked = False
             If anaon(23) Then
                 fcal.CheckBox23.Checked = True
             End If
@@ -672,6 +695,7 @@ Partial Public Class DAQ
             fcal.I24.Text = anamin(24)
             fcal.O24.Text = anamax(24)
             fcal.P24.Text = anafilt(24)
+            fcal.CheckBox24.Checked = False
             If anaon(24) Then
                 fcal.CheckBox24.Checked = True
             End If

@@ -193,6 +193,7 @@ Partial Public Class DAQ
             fcal.I17.Text = anamin(17)
             fcal.O17.Text = anamax(17)
             fcal.P17.Text = anafilt(17)
+            fcal.CheckBox17.Checked = False
             If anaon(17) = True Then fcal.CheckBox17.Checked = True
 
             fcal.T18.Text = analabel(18)
@@ -201,6 +202,7 @@ Partial Public Class DAQ
             fcal.I18.Text = anamin(18)
             fcal.O18.Text = anamax(18)
             fcal.P18.Text = anafilt(18)
+            fcal.CheckBox18.Checked = False
             If anaon(18) = True Then fcal.CheckBox18.Checked = True
 
             fcal.T19.Text = analabel(19)
@@ -209,6 +211,7 @@ Partial Public Class DAQ
             fcal.I19.Text = anamin(19)
             fcal.O19.Text = anamax(19)
             fcal.P19.Text = anafilt(19)
+            fcal.CheckBox19.Checked = False
             If anaon(19) = True Then fcal.CheckBox19.Checked = True
 
             fcal.T20.Text = analabel(20)
@@ -217,6 +220,7 @@ Partial Public Class DAQ
             fcal.I20.Text = anamin(20)
             fcal.O20.Text = anamax(20)
             fcal.P20.Text = anafilt(20)
+            fcal.CheckBox20.Checked = False
             If anaon(20) = True Then fcal.CheckBox20.Checked = True
 
             fcal.T21.Text = analabel(21)
@@ -225,6 +229,7 @@ Partial Public Class DAQ
             fcal.I21.Text = anamin(21)
             fcal.O21.Text = anamax(21)
             fcal.P21.Text = anafilt(21)
+            fcal.CheckBox21.Checked = False
             If anaon(21) = True Then fcal.CheckBox21.Checked = True
 
             fcal.T22.Text = analabel(22)
@@ -233,6 +238,7 @@ Partial Public Class DAQ
             fcal.I22.Text = anamin(22)
             fcal.O22.Text = anamax(22)
             fcal.P22.Text = anafilt(22)
+            fcal.CheckBox22.Checked = False
             If anaon(22) = True Then fcal.CheckBox22.Checked = True
 
             fcal.T23.Text = analabel(23)
@@ -241,6 +247,7 @@ Partial Public Class DAQ
             fcal.I23.Text = anamin(23)
             fcal.O23.Text = anamax(23)
             fcal.P23.Text = anafilt(23)
+            fcal.CheckBox23.Checked = False
             If anaon(23) = True Then fcal.CheckBox23.Checked = True
 
             fcal.T24.Text = analabel(24)
@@ -249,14 +256,17 @@ Partial Public Class DAQ
             fcal.I24.Text = anamin(24)
             fcal.O24.Text = anamax(24)
             fcal.P24.Text = anafilt(24)
+            fcal.CheckBox24.Checked = False
             If anaon(24) = True Then fcal.CheckBox24.Checked = True
 
             ' Str puts a leading space before a non-negative number, and LTrim removes it, so
             ' compt = 3 gives "COM3".
             comstr = "COM" & LTrim(Str(compt))
 
-            COMport.DiscardInBuffer()
-            If COMport.IsOpen = True Then COMport.Close()
+            If COMport.IsOpen = True Then
+                COMport.DiscardInBuffer()
+                COMport.Close()
+            End If
 
             COMport.PortName = comstr
             COMport.BaudRate = compBR
@@ -265,8 +275,8 @@ Partial Public Class DAQ
             COMport.ReadBufferSize = 64
 
             ' If the port will not open, the user is shown the available ports and asked for a new
-            ' port number and baud rate. The retry Open is outside this Try, so a second failure
-            ' leaves the handler.
+            ' port number and baud rate. A second failure is reported and leaves the port closed;
+            ' the log and the displays are still set up.
             Try
                 COMport.Open()
 
@@ -290,10 +300,12 @@ Partial Public Class DAQ
                 ' Val gives 0 for text that does not start with a number.
                 compt = Val(compts)
 
-                compBR = InputBox("Currently using: " & Str(compBR) & _
+                ' Cancel, an empty or a non-numeric answer keeps the baud rate.
+                tempstr = InputBox("Currently using: " & Str(compBR) & _
                           ". Enter Baud Rate." & vbCr _
                         & "Typically: 19200, 38400, 115200 (High Speed)",
                         "Enter New Baud Rate", compBR, 5, 5)
+                If Val(tempstr) > 0 Then compBR = Val(tempstr)
 
                 ' The port name is built from the typed text, not from compt, so the text is used
                 ' exactly as entered.
@@ -301,28 +313,34 @@ Partial Public Class DAQ
 
                 COMport.PortName = comstr
                 COMport.BaudRate = compBR
-                COMport.Open()
+                Try
+                    COMport.Open()
+                Catch ex As Exception
+                    MsgBox(comstr & " could not be opened:" & vbCr & ex.Message)
+                End Try
 
             End Try
 
             FileClose(2)
 
-            ' The log name comes from the calibration name. The first "CAL" anywhere in the full
-            ' path, folders included, is found case-insensitively through this upper-case copy and
+            ' The log name comes from the calibration name. The first "CAL" in the file name, not
+            ' in its folders, is found case-insensitively through this upper-case copy and
             ' replaced by "LOG", and the rest keeps its original case. For example,
             ' C:\Data\MyCal.csv becomes C:\Data\MyLOG.csv.
             SaveFile = UCase(CalFile)
+            Dim namepos As Integer = Len(CalFile) - Len(Path.GetFileName(CalFile)) + 1
 
-            If (InStr(SaveFile, "CAL")) Then
-                SaveFile = Mid(CalFile, 1, InStr(SaveFile, "CAL") - 1) _
-                        & "LOG" & Mid(CalFile, InStr(SaveFile, "CAL") + 3, _
+            If (InStr(namepos, SaveFile, "CAL")) Then
+                SaveFile = Mid(CalFile, 1, InStr(namepos, SaveFile, "CAL") - 1) _
+                        & "LOG" & Mid(CalFile, InStr(namepos, SaveFile, "CAL") + 3, _
                                                            Len(CalFile))
             Else
 
-                ' If there is no "CAL", everything from the first dot on is replaced by "LOG.CSV",
-                ' so run.csv becomes runLOG.CSV. A name with no dot just gets "LOG.CSV" appended.
-                If (InStr(SaveFile, ".")) Then
-                    SaveFile = Mid(CalFile, 1, InStr(CalFile, ".") - 1) _
+                ' If there is no "CAL", everything from the file name's first dot on is replaced by
+                ' "LOG.CSV", so run.csv becomes runLOG.CSV. A name with no dot just gets "LOG.CSV"
+                ' appended.
+                If (InStr(namepos, SaveFile, ".")) Then
+                    SaveFile = Mid(CalFile, 1, InStr(namepos, CalFile, ".") - 1) _
                                                                  & "LOG.CSV"
                 Else
                     SaveFile = CalFile & "LOG.CSV"
@@ -330,7 +348,7 @@ Partial Public Class DAQ
             End If
 
             ' An existing log is kept as a backup in the same folder, with "BAK.CSV" put after the
-            ' text before its first dot. For example, runLOG.CSV becomes runLOGBAK.CSV.
+            ' text before its last dot. For example, runLOG.CSV becomes runLOGBAK.CSV.
             If System.IO.File.Exists(SaveFile) Then
 
                 Dim datafileinf As New FileInfo(SaveFile)
@@ -340,8 +358,8 @@ Partial Public Class DAQ
 
                 tempstr = dataName
 
-                If (InStr(SaveFile, ".")) Then
-                    tempstr = Mid(tempstr, 1, InStr(tempstr, ".") - 1) _
+                If (InStr(tempstr, ".")) Then
+                    tempstr = Mid(tempstr, 1, InStrRev(tempstr, ".") - 1) _
                                                           & "BAK.CSV"
                 Else
                     tempstr = tempstr & "BAK.CSV"

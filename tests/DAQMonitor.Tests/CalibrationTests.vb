@@ -44,12 +44,14 @@ Public Class CalibrationTests
             Dim fcal = Bench.Window(Of Fcal)()
             fcal.TextBox1.Text = "Junk"
             fcal.TextBox32.Text = "7"
+            fcal.CheckBox3.Checked = True
             fcal.ButAbort.PerformClick()
             Assert.False(fcal.Visible)
             b.Sample("100,5")
             Assert.Equal({"RPM Eng", "200.0"}, {daq.Label1.Text, daq.TextBox1.Text})
             daq.CalBut.PerformClick()
             Assert.Equal({"RPM Eng", "2"}, {fcal.TextBox1.Text, fcal.TextBox32.Text})
+            Assert.False(fcal.CheckBox3.Checked)
         End Using
     End Sub
 
@@ -66,7 +68,9 @@ Public Class CalibrationTests
             fcal.Button1.PerformClick()
             Assert.Equal({"RPM Eng", "4"}, {daq.Label1.Text, daq.PortBox.Text})
             b.Answer("Load Calibration File", other)
+            fcal.CheckBox17.Checked = True
             fcal.Button1.PerformClick()
+            Assert.False(fcal.CheckBox17.Checked)
             Assert.Equal({"Speed", "Torque", "10", "5"}, {daq.Label1.Text, fcal.TextBox2.Text, fcal.TextBox31.Text, daq.PortBox.Text})
             Assert.Equal(Path.Combine(b.Folder, "DYNOLOG.CSV"), daq.LogBox.Text)
             Assert.Equal("earlier run", File.ReadAllText(Path.Combine(b.Folder, "DYNOLOGBAK.CSV")))
@@ -75,6 +79,24 @@ Public Class CalibrationTests
             Dim log = b.Finish()
             Assert.Equal("""Time (s)"",""Speed"",""Torque"",""Weight (g)""", log(1))
             Assert.Equal({"120", "30", ""}, Bench.Rows(log).Single().Skip(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadFromACalFolderNamingMissingPortsKeepsTheBaudAndStartsTheLogBesideIt()
+        Using b As New Bench
+            Dim daq = Started(b)
+            Directory.CreateDirectory(Path.Combine(b.Folder, "Calib"))
+            Dim other = b.Cal(Path.Combine("Calib", "DYNOCAL.CSV"), 7, {Bench.Ch("Speed")})
+            daq.CalBut.PerformClick()
+            b.Answer("Load Calibration File", other)
+            b.Answer("Enter New Com Port #", "8")
+            b.Answer("Enter New Baud Rate", Nothing)
+            b.Answer("DAQMonitor", "")
+            Bench.Window(Of Fcal)().Button1.PerformClick()
+            Dim log = Path.Combine(b.Folder, "Calib", "DYNOLOG.CSV")
+            Assert.Equal({log, "Speed", "8", "19200"}, {daq.LogBox.Text, daq.Label1.Text, daq.PortBox.Text, daq.TBBaud.Text})
+            Assert.Equal("""Time (s)"",""Speed"",""Weight (g)""", b.Finish()(1))
         End Using
     End Sub
 

@@ -6,11 +6,12 @@ Public Class StartTests
     <Fact>
     Public Sub OpensWithTheCalibrationFilesLabelsAndLogsTheirHeader()
         Using b As New Bench
-            Dim cal = b.Cal("RIGCAL.CSV", 4, {Bench.Ch("Engine RPM", max:=6000), Bench.Ch("Oil C", isOn:=False), Bench.Ch("Boost kPa")})
+            Directory.CreateDirectory(Path.Combine(b.Folder, "Calib"))
+            Dim cal = b.Cal(Path.Combine("Calib", "RIGCAL.CSV"), 4, {Bench.Ch("Engine RPM", max:=6000), Bench.Ch("Oil C", isOn:=False), Bench.Ch("Boost kPa")})
             b.Port(4)
             Dim daq = b.Start(cal)
             Assert.Equal({"Engine RPM", "Oil C", "Boost kPa"}, {daq.Label1.Text, daq.Label2.Text, daq.Label3.Text})
-            Assert.Equal(Path.Combine(b.Folder, "RIGLOG.CSV"), daq.LogBox.Text)
+            Assert.Equal(Path.Combine(b.Folder, "Calib", "RIGLOG.CSV"), daq.LogBox.Text)
             Dim log = b.Finish()
             Assert.Equal("""Time (s)"",""Engine RPM"",""Boost kPa"",""Weight (g)""", log(1))
         End Using
