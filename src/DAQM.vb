@@ -47,7 +47,9 @@ Partial Public Class DAQ
         compt = CInt(Val(compts))
         comstr = "COM" & LTrim(Str(compt))
         COMport.PortName = comstr
-        compBR = InputBox("Currently using: " & Str(compBR) & ". Enter Baud Rate." & vbCr & "Typically: 19200, 38400", "Enter New Baud Rate", compBR, 5, 5)
+        ' Cancel, an empty or a non-numeric answer keeps the baud rate.
+        tempstr = InputBox("Currently using: " & Str(compBR) & ". Enter Baud Rate." & vbCr & "Typically: 19200, 38400", "Enter New Baud Rate", compBR, 5, 5)
+        If Val(tempstr) > 0 Then compBR = Val(tempstr)
         COMport.BaudRate = compBR
         Try
             COMport.Open()
@@ -56,10 +58,17 @@ Partial Public Class DAQ
             For Each sport As String In My.Computer.Ports.SerialPortNames
                 serports = serports & sport & ", "
             Next
-            compt = InputBox(comstr & " Does Not Exist or is being used by another application." & vbCr & "Available Ports: " & serports, "Enter New Com Port #", 1, 5, 5)
+            compts = InputBox(comstr & " Does Not Exist or is being used by another application." & vbCr & "Available Ports: " & serports, "Enter New Com Port #", 1, 5, 5)
+            If compts = "" Then End
+            compt = CInt(Val(compts))
             comstr = "COM" & LTrim(Str(compt))
             COMport.PortName = comstr
-            COMport.Open()
+            ' A second failure is reported and leaves the port closed.
+            Try
+                COMport.Open()
+            Catch ex2 As Exception
+                MsgBox(comstr & " could not be opened:" & vbCr & ex2.Message)
+            End Try
         End Try
         TBBaud.Text = compBR
         PortBox.Text = compt
@@ -130,7 +139,10 @@ Partial Public Class DAQ
         End If
     End Sub
     Private Sub Z11() Handles f3d.sav
-        file3d = InputBox("Current 3D Save File: " & file3d, "Enter New 3D Graph Data Filename ", file3d)
+        tempstr = InputBox("Current 3D Save File: " & file3d, "Enter New 3D Graph Data Filename ", file3d)
+        ' Cancel or an empty name saves nothing.
+        If tempstr = "" Then Exit Sub
+        file3d = tempstr
         ' FileOpen fails if file number 3 is already open, so it is closed first.
         FileClose(3)
 
@@ -154,7 +166,7 @@ Partial Public Class DAQ
         ' This empty leading field shifts the X labels one column right, so they sit under the
         ' data columns rather than the Y-label column.
         Write(3)
-        For i = 0 To 20
+        For i = 0 To gxs
             Write(3, i * anamax(gcx) / gxs)
         Next
         WriteLine(3)
@@ -170,13 +182,17 @@ Partial Public Class DAQ
             FSBut.Text = "Fuel Scale"
         Else
             Cmd = ("COM" & LTrim(Str(FScompt)))
-            FScompt = InputBox("Current Port: " & Cmd & vbCr & "Available Ports: " & serports, "Enter New Fuel Scale Com Port #", FScompt, 5, 5)
-            FSBaud = InputBox("Currently using: " & Str(FSBaud) & ". Enter Baud Rate." & vbCr & "Typically: 9600, 19200", "Enter New Baud Rate", FSBaud, 5, 5)
+            ' Cancel, or an empty or non-numeric baud rate, leaves the scale off.
+            compts = InputBox("Current Port: " & Cmd & vbCr & "Available Ports: " & serports, "Enter New Fuel Scale Com Port #", FScompt, 5, 5)
+            If compts = "" Then Exit Sub
+            FScompt = CInt(Val(compts))
+            tempstr = InputBox("Currently using: " & Str(FSBaud) & ". Enter Baud Rate." & vbCr & "Typically: 9600, 19200", "Enter New Baud Rate", FSBaud, 5, 5)
+            If Val(tempstr) <= 0 Then Exit Sub
+            FSBaud = Val(tempstr)
             Cmd = "COM" & LTrim(Str(FScompt))
             FSCOMport.PortName = Cmd
             FSCOMport.BaudRate = FSBaud
             FSCOMport.ReadBufferSize = 64
-            FSON = True
             Try
                 FSCOMport.Open()
             Catch ex As Exception
@@ -188,12 +204,21 @@ Partial Public Class DAQ
                 ' Cancelling here also ends the whole application.
                 If compts = "" Then End
                 FScompt = CInt(Val(compts))
-                FSBaud = InputBox("Currently using: " & Str(FSBaud) & ". Enter Baud Rate." & vbCr & "Typically: 9600, 19200", "Enter New Baud Rate", FSBaud, 5, 5)
+                tempstr = InputBox("Currently using: " & Str(FSBaud) & ". Enter Baud Rate." & vbCr & "Typically: 9600, 19200", "Enter New Baud Rate", FSBaud, 5, 5)
+                If Val(tempstr) <= 0 Then Exit Sub
+                FSBaud = Val(tempstr)
                 Cmd = "COM" & LTrim(FScompt)
                 FSCOMport.PortName = Cmd
                 FSCOMport.BaudRate = FSBaud
-                FSCOMport.Open()
+                ' A second failure is reported and leaves the scale off.
+                Try
+                    FSCOMport.Open()
+                Catch ex2 As Exception
+                    MsgBox(Cmd & " could not be opened:" & vbCr & ex2.Message)
+                    Exit Sub
+                End Try
             End Try
+            FSON = True
             FSBut.Text = "Scale is ON"
         End If
     End Sub

@@ -115,6 +115,25 @@ Public Class AcquisitionTests
     End Sub
 
     <Fact>
+    Public Sub ChangeComsToMissingPortsKeepsTheBaudReportsAndALoadReopens()
+        Using b As New Bench
+            Dim daq = Started(b)
+            b.Answer("Enter New Com Port #", "7")
+            b.Answer("Enter New Baud Rate", Nothing)
+            b.Answer("Enter New Com Port #", "8")
+            b.Answer("DAQMonitor", "")
+            daq.ButCom.PerformClick()
+            Assert.Equal({"8", "19200"}, {daq.PortBox.Text, daq.TBBaud.Text})
+            b.Port(5)
+            daq.CalBut.PerformClick()
+            b.Answer("Load Calibration File", b.Cal("DYNOCAL.CSV", 5, Channels))
+            Bench.Window(Of DAQMonitor.Fcal)().Button1.PerformClick()
+            b.Sample("50,0,0,0", port:=5)
+            Assert.Equal("101.0", daq.TextBox1.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FuelScaleWeightShowsAndEndsEachLogRow()
         Using b As New Bench
             Dim daq = Started(b)

@@ -151,6 +151,8 @@ Public Class ChartTests
             Dim f3d = Bench.Window(Of F3D)()
             b.Sample("3000,25,0,10")
             Assert.Equal({"RPM", "Torque", "Volts"}, {f3d.Lx.Text, f3d.Ly.Text, f3d.Lz.Text})
+            b.Answer("Enter New 3D Graph Data Filename ", Nothing)
+            f3d.ButSav.PerformClick()
             Dim saved = Path.Combine(b.Folder, "GRID.CSV")
             b.Answer("Enter New 3D Graph Data Filename ", saved)
             f3d.ButSav.PerformClick()
