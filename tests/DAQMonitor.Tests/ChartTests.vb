@@ -97,8 +97,11 @@ Public Class ChartTests
                 ' Frees a window that waits for a "Z" the unit never sends, so that the test fails, not hangs.
                 ThreadPool.QueueUserWorkItem(Sub() If Not cleared.WaitOne(3000) Then b.Send(4, "Z"))
                 Dim clock = Stopwatch.StartNew()
-                b.Sample("2300,40,7,5")
-                cleared.Set()
+                Try
+                    b.Sample("2300,40,7,5")
+                Finally
+                    cleared.Set()
+                End Try
                 Assert.InRange(clock.Elapsed.TotalSeconds, 0, 2)
             End Using
             Assert.Empty(daq.Chart2.Series(0).Points)
