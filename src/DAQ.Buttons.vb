@@ -10,7 +10,7 @@ Partial Public Class DAQ
     ''' CalFile changes only when the dialog returns OK. Cancelling keeps the old name and saves
     ''' nothing.
     ''' </summary>
-    Private Sub Z13() Handles fcal.Sav
+    Private Sub fcal_Sav() Handles fcal.Sav
         Dim SaveFileDialog1 As New SaveFileDialog()
         Dim Result As DialogResult
         With SaveFileDialog1
@@ -76,45 +76,45 @@ Partial Public Class DAQ
         Me.Invoke(New MethodInvoker(AddressOf Display))
     End Sub
 
-    Private Sub Z1() Handles f3d.ex3dg
+    Private Sub f3d_ex3dg() Handles f3d.ex3dg
         But3D.PerformClick()
     End Sub
 
-    Private Sub Z2() Handles f3d.thi
+    Private Sub f3d_thi() Handles f3d.thi
         gth = gth + 0.1
     End Sub
 
-    Private Sub Z3() Handles f3d.thd
+    Private Sub f3d_thd() Handles f3d.thd
         gth = gth - 0.1
     End Sub
 
-    Private Sub Z4() Handles f3d.phi
+    Private Sub f3d_phi() Handles f3d.phi
         gph = gph + 0.1
     End Sub
 
-    Private Sub Z5() Handles f3d.phd
+    Private Sub f3d_phd() Handles f3d.phd
         gph = gph - 0.1
     End Sub
 
-    Private Sub Z6() Handles f3d.zd
+    Private Sub f3d_zd() Handles f3d.zd
         gf = gf - 1
         ' The zoom factor never drops below 1.
         If (gf < 1) Then gf = 1
     End Sub
 
-    Private Sub Z7() Handles f3d.zi
+    Private Sub f3d_zi() Handles f3d.zi
         gf = gf + 1
     End Sub
 
-    Private Sub Z9() Handles fcal.Ex
+    Private Sub fcal_Ex() Handles fcal.Ex
         CalBut.PerformClick()
     End Sub
 
-    Private Sub Z10() Handles fcal.ab
+    Private Sub fcal_ab() Handles fcal.ab
         fcal.Hide()
     End Sub
 
-    Private Sub Z8() Handles f3d.clr
+    Private Sub f3d_clr() Handles f3d.clr
         ' Both bounds are inclusive, so g must span at least 0..gxs by 0..gys.
         For i = 0 To gxs 'col
             For j = 0 To gys 'row
@@ -138,7 +138,7 @@ Partial Public Class DAQ
             gcz = LBz.SelectedIndex + 1
         End If
     End Sub
-    Private Sub Z11() Handles f3d.sav
+    Private Sub f3d_sav() Handles f3d.sav
         tempstr = InputBox("Current 3D Save File: " & file3d, "Enter New 3D Graph Data Filename ", file3d)
         ' Cancel or an empty name saves nothing.
         If tempstr = "" Then Exit Sub

@@ -14,7 +14,7 @@ Partial Public Class DAQ
     ''' from the channel arrays and shows it. When it is showing, this reads every field back, hides
     ''' it, and pushes labels and ranges into the captions, charts and selection lists.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalBut.Click
+    Private Sub CalBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalBut.Click
 
         If fcal.Visible = True Then
 

@@ -10,7 +10,7 @@ Partial Public Class DAQ
     ''' the charts and channel lists. If the dialog is cancelled, only the channel labels at the end
     ''' are refreshed.
     ''' </summary>
-    Private Sub Z12() Handles fcal.Ld
+    Private Sub fcal_Ld() Handles fcal.Ld
 
         Dim d As New System.Windows.Forms.OpenFileDialog
 

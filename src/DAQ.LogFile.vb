@@ -2,7 +2,7 @@ Option Explicit On
 Partial Public Class DAQ
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButLog.Click
+    Private Sub ButLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButLog.Click
         Dim sfd As New SaveFileDialog()
         Dim result As DialogResult
         Dim fname As String
