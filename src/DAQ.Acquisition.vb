@@ -167,11 +167,7 @@ Partial Public Class DAQ
                         ' RxRes holds the unterminated tail of the previous chunk, so a line split
                         ' across two reads is joined before parsing.
                         Rxtmp = RxRes & Rxtmp
-                        Dim oldstring As String
-                        Dim res As Integer = Len(Rxtmp)
-                        Dim endln As Integer = InStr(Rxtmp, vbCr, CompareMethod.Binary)
                         While InStr(Rxtmp, vbCr, CompareMethod.Binary) > 1
-                            oldstring = Rxtmp
                             ' Keeps the line plus the character after the CR. For "1,2" CR LF "3",
                             ' InStr is 4, so the line gets five characters and Rxtmp keeps LF "3".
                             Dim line As String = Mid(Rxtmp, 1, InStr(Rxtmp, vbCr, CompareMethod.Binary) + 1)
